@@ -1,5 +1,6 @@
 Imports smartPCN.Objects
 
+Namespace View.MasterData
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ucClassification
     Inherits System.Windows.Forms.UserControl
@@ -132,3 +133,4 @@ Partial Class ucClassification
     Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
 
 End Class
+End Namespace

@@ -3,6 +3,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
 Imports System.ComponentModel
 
+Namespace View.MasterData
 Public Class ucClassification
 
     Private mdt As DataTable
@@ -19,6 +20,7 @@ Public Class ucClassification
 
     Public Sub init(ByRef objSmartPCN As smartPCN.Objects.SmartPCN)
 
+        mClassifications = objSmartPCN.ClassificationInfo
         initDataTable()
 
         loadList()
@@ -119,3 +121,4 @@ Public Class ucClassification
     End Function
 
 End Class
+End Namespace

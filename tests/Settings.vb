@@ -1,0 +1,2 @@
+' The tests open windows, so they run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
