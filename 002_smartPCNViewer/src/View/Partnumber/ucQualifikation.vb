@@ -26,6 +26,7 @@ Public Class ucQualifikation
             txtResultDate.Text = mQualification.QualificationResultDate
             txtSchedule.Text = mQualification.QualificationSchedule
             txtFinalDate.Text = mQualification.QualificationFinalDate
+            txtSamplesDate.Text = mQualification.QualificationSamplesDate
         End If
     End Sub
 
