@@ -28,6 +28,13 @@ Public Class frmView
 
     End Sub
 
+    Private Sub frmView_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        ' Minimized views are lined up by the main window.
+        If TypeOf MdiParent Is frmMain Then
+            If WindowState = FormWindowState.Minimized Then CType(MdiParent, frmMain).addMinimizedWindow(Me) Else CType(MdiParent, frmMain).removeMinimizedWindow(Me)
+        End If
+    End Sub
+
     Private Sub UltraTabControl1_SelectedTabChanged(sender As Object, e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles UltraTabControl1.SelectedTabChanged
         Dim ctlUserControl As Control = Nothing
 
