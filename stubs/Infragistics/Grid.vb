@@ -342,7 +342,7 @@ Namespace Win.UltraWinGrid
         ''' selected rows are no longer those of the last change; a cancel brings those back.
         ''' </summary>
         Private Sub checkSelection() Handles mGrid.SelectionChanged
-            If mblnSuppress Then Return
+            If mblnSuppress OrElse Disposing Then Return
             Dim newSelection = currentSelection()
             If newSelection.SequenceEqual(mLastSelection) Then Return
             Dim before As New BeforeSelectChangeEventArgs(GetType(UltraGridRow), New Selected(New SelectedRowsCollection(Me, newSelection)))
