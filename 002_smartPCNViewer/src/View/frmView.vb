@@ -5,6 +5,7 @@ Public Class frmView
     Private mblnEnableControls As Boolean = True
     Private mobjSmartPCN As Objects.SmartPCN
     Private mstrTempPath As String
+    Private mWindowState As FormWindowState
 #End Region
 
 #Region "Constructors"
@@ -29,10 +30,10 @@ Public Class frmView
     End Sub
 
     Private Sub frmView_Resize(sender As Object, e As EventArgs) Handles Me.Resize
-        ' Minimized views are lined up by the main window.
-        If TypeOf MdiParent Is frmMain Then
-            If WindowState = FormWindowState.Minimized Then CType(MdiParent, frmMain).addMinimizedWindow(Me) Else CType(MdiParent, frmMain).removeMinimizedWindow(Me)
-        End If
+        ' Minimized views are lined up by the main window; only a change of the state is reported.
+        If WindowState = mWindowState OrElse TypeOf MdiParent IsNot frmMain Then Exit Sub
+        mWindowState = WindowState
+        If WindowState = FormWindowState.Minimized Then CType(MdiParent, frmMain).addMinimizedWindow(Me) Else CType(MdiParent, frmMain).removeMinimizedWindow(Me)
     End Sub
 
     Private Sub UltraTabControl1_SelectedTabChanged(sender As Object, e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles UltraTabControl1.SelectedTabChanged
