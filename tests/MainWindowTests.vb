@@ -34,7 +34,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub OpenOfNoPackageShowsErrorAndNoView()
-        Dim strFile = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".spcn")
+        Dim strFile = Path.Combine(TestPackage.newFolder(), "package.spcn")
         File.WriteAllText(strFile, "no zip")
         Dim strShown As String = Nothing
         Using frm As New frmMain
@@ -44,6 +44,25 @@ Public Class MainWindowTests
 
             Assert.False(String.IsNullOrEmpty(strShown))
             Assert.Empty(frm.MdiChildren)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MinimizedViewsJoinTheMainWindowsListUntilRestored()
+        Using frm As New frmMain
+            frm.Show()
+            Dim minimized = CType(GetType(frmMain).GetField("malMinimizedWindows", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), ArrayList)
+            Dim strFile = TestPackage.create()
+            Dim views = {New View.frmView(strFile), New View.frmView(strFile)}
+            For Each singleView In views
+                singleView.MdiParent = frm
+                singleView.Show()
+                singleView.WindowState = FormWindowState.Minimized
+            Next
+            Assert.Equal(views, minimized.Cast(Of View.frmView))
+
+            views(0).WindowState = FormWindowState.Normal
+            Assert.Equal({views(1)}, minimized.Cast(Of View.frmView))
         End Using
     End Sub
 

@@ -69,10 +69,17 @@ Friend Module TestPackage
         </attachments>
 
     ''' <summary>
-    ''' Writes the package to a new file with the given extension and returns its path.
+    ''' A new empty folder.
+    ''' </summary>
+    Friend Function newFolder() As String
+        Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "pkg-" & Guid.NewGuid().ToString("N"))).FullName
+    End Function
+
+    ''' <summary>
+    ''' Writes the package to a file with the given extension in a new folder and returns its path.
     ''' </summary>
     Friend Function create(Optional strExtension As String = ".spcn") As String
-        Dim strFile = Path.Combine(Path.GetTempPath(), "pkg-" & Guid.NewGuid().ToString("N") & strExtension)
+        Dim strFile = Path.Combine(newFolder(), "package" & strExtension)
         Using zip = ZipFile.Open(strFile, ZipArchiveMode.Create)
             writeEntry(zip, "SmartPCN.xml", SmartPcnXml.ToString())
             writeEntry(zip, "attachments.xml", AttachmentsXml.ToString())
@@ -140,9 +147,11 @@ Friend Module TestPackage
     End Sub
 
     ''' <summary>
-    ''' Takes the open-file dialog: enters the file name and opens it.
+    ''' Takes the open-file dialog, which starts in a new empty folder: enters the file's path and
+    ''' opens it.
     ''' </summary>
     Friend Function openFile(strFile As String) As Func(Of Form, Boolean)
+        smartPCN.Viewer.My.MySettings.Default.strLastZIPDirectory = newFolder()
         Return Function(frm)
                    If frm.Text <> "Open" Then Return False
                    find(Of ComboBox)(frm).First(Function(c) c.Text = "*.zip;*.spcn").Text = strFile
