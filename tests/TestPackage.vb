@@ -108,11 +108,15 @@ Friend Module TestPackage
     End Function
 
     ''' <summary>
-    ''' A click on a cell of the grid: makes it the grid's current cell.
+    ''' A mouse click on the first shown cell of the grid's row.
     ''' </summary>
     Friend Sub clickRow(grid As Infragistics.Win.UltraWinGrid.UltraGrid, intRow As Integer)
         Dim view = find(Of DataGridView)(grid)(0)
-        view.CurrentCell = view.Rows(intRow).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        Dim cell = view.GetCellDisplayRectangle(view.Rows(intRow).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible).ColumnIndex, intRow, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)
+        For Each strMethod In {"OnMouseDown", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(strMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(view, {e})
+        Next
         Application.DoEvents()
     End Sub
 

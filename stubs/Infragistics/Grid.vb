@@ -82,7 +82,57 @@ Namespace Win.UltraWinGrid
         Inherits UserControl
         Implements ISupportInitialize
 
-        Private WithEvents mGrid As New DataGridView
+        ''' <summary>
+        ''' A DataGridView that tells whether the user's mouse or keys, or a sort, are at work in it.
+        ''' </summary>
+        Private Class InputGrid
+            Inherits DataGridView
+
+            Friend blnUserInput As Boolean
+            Friend blnSorting As Boolean
+
+            Private Sub byUser(action As Action)
+                blnUserInput = True
+                Try
+                    action()
+                Finally
+                    blnUserInput = False
+                End Try
+            End Sub
+
+            Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+                byUser(Sub() MyBase.OnMouseDown(e))
+            End Sub
+
+            Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
+                byUser(Sub() MyBase.OnMouseMove(e))
+            End Sub
+
+            Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+                byUser(Sub() MyBase.OnMouseUp(e))
+            End Sub
+
+            Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+                byUser(Sub() MyBase.OnKeyDown(e))
+            End Sub
+
+            Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+                Dim blnDone As Boolean
+                byUser(Sub() blnDone = MyBase.ProcessDataGridViewKey(e))
+                Return blnDone
+            End Function
+
+            Public Overrides Sub Sort(dataGridViewColumn As DataGridViewColumn, direction As ListSortDirection)
+                blnSorting = True
+                Try
+                    MyBase.Sort(dataGridViewColumn, direction)
+                Finally
+                    blnSorting = False
+                End Try
+            End Sub
+        End Class
+
+        Private WithEvents mGrid As New InputGrid
         Private WithEvents mFilterGrid As New DataGridView
         Private ReadOnly mChildGrid As New DataGridView
         Private ReadOnly mSummaryLabel As New Label
@@ -155,7 +205,7 @@ Namespace Win.UltraWinGrid
         Public Property ActiveRow As UltraGridRow
             Get
                 If mGrid.CurrentRow Is Nothing Then Return Nothing
-                Return rowFor(DisplayLayout.Bands(0), CType(mGrid.CurrentRow.DataBoundItem, DataRowView).Row)
+                Return rowFor(DisplayLayout.Bands(0), mGrid.CurrentRow)
             End Get
             Set(value As UltraGridRow)
                 If value Is Nothing Then
@@ -163,6 +213,7 @@ Namespace Win.UltraWinGrid
                 ElseIf value.GridRow IsNot Nothing Then
                     mGrid.CurrentCell = value.GridRow.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
                 End If
+                restoreSelection()
             End Set
         End Property
 
@@ -181,6 +232,14 @@ Namespace Win.UltraWinGrid
         Friend Function rowFor(band As UltraGridBand, dataRow As DataRow) As UltraGridRow
             If Not mRowCache.ContainsKey(dataRow) Then mRowCache(dataRow) = New UltraGridRow(band, dataRow)
             Return mRowCache(dataRow)
+        End Function
+
+        ''' <summary>
+        ''' The row that a row of the inner grid shows, or Nothing while the grid holds it unbound.
+        ''' </summary>
+        Friend Function rowFor(band As UltraGridBand, gridRow As DataGridViewRow) As UltraGridRow
+            Dim rowView = TryCast(gridRow.DataBoundItem, DataRowView)
+            Return If(rowView Is Nothing, Nothing, rowFor(band, rowView.Row))
         End Function
 
         Private Sub bind()
@@ -302,10 +361,13 @@ Namespace Win.UltraWinGrid
             Next
         End Sub
 
-        Private Sub mFilterGrid_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles mFilterGrid.CellValueChanged
+        ''' <summary>
+        ''' A filter text that the user has entered, or that was set in a filter cell, filters band 0.
+        ''' </summary>
+        Private Sub mFilterGrid_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles mFilterGrid.CellValueChanged, mFilterGrid.CellEndEdit
             If e.RowIndex < 0 Then Return
             Dim band = DisplayLayout.Bands(0)
-            band.ColumnFilters.setCondition(mFilterGrid.Columns(e.ColumnIndex).Name, Convert.ToString(mFilterGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))
+            If Not band.ColumnFilters.setCondition(mFilterGrid.Columns(e.ColumnIndex).Name, Convert.ToString(mFilterGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)) Then Return
             band.applyFilter()
             RaiseEvent AfterRowFilterChanged(Me, New AfterRowFilterChangedEventArgs())
         End Sub
@@ -320,7 +382,7 @@ Namespace Win.UltraWinGrid
         Private Function currentSelection() As List(Of UltraGridRow)
             Dim band = DisplayLayout.Bands(0)
             Return mGrid.SelectedRows.Cast(Of DataGridViewRow).OrderBy(Function(r) r.Index).Select(
-                Function(r) rowFor(band, CType(r.DataBoundItem, DataRowView).Row)).ToList()
+                Function(r) rowFor(band, r)).Where(Function(r) r IsNot Nothing).ToList()
         End Function
 
         Friend Sub selectRow(row As UltraGridRow, blnSelected As Boolean)
@@ -334,24 +396,52 @@ Namespace Win.UltraWinGrid
         End Sub
 
         Friend Sub clearSelection()
+            mblnSuppress = True
             mGrid.ClearSelection()
+            mblnSuppress = False
+            checkSelection()
+        End Sub
+
+        ''' <summary>
+        ''' The user's selection is checked; one that the inner grid makes by itself, as when it is
+        ''' bound, shown, filtered or sorted, is taken back.
+        ''' </summary>
+        Private Sub mGrid_SelectionChanged(sender As Object, e As EventArgs) Handles mGrid.SelectionChanged
+            If mblnSuppress OrElse Disposing OrElse mGrid.blnSorting Then Return
+            If mGrid.blnUserInput Then checkSelection() Else restoreSelection()
+        End Sub
+
+        ''' <summary>
+        ''' Runs a change of the shown rows, such as a filter or a sort, and then selects again the
+        ''' selected rows that are still shown.
+        ''' </summary>
+        Friend Sub changeRows(change As Action)
+            mblnSuppress = True
+            change()
+            mblnSuppress = False
+            restoreSelection()
+        End Sub
+
+        Private Sub restoreSelection()
+            mblnSuppress = True
+            Dim band = DisplayLayout.Bands(0)
+            For Each gridRow As DataGridViewRow In mGrid.Rows
+                gridRow.Selected = mLastSelection.Contains(rowFor(band, gridRow))
+            Next
+            mblnSuppress = False
         End Sub
 
         ''' <summary>
         ''' Raises BeforeSelectChange and, unless it is cancelled, AfterSelectChange, whenever the
         ''' selected rows are no longer those of the last change; a cancel brings those back.
         ''' </summary>
-        Private Sub checkSelection() Handles mGrid.SelectionChanged
-            If mblnSuppress OrElse Disposing Then Return
+        Private Sub checkSelection()
             Dim newSelection = currentSelection()
             If newSelection.SequenceEqual(mLastSelection) Then Return
             Dim before As New BeforeSelectChangeEventArgs(GetType(UltraGridRow), New Selected(New SelectedRowsCollection(Me, newSelection)))
             RaiseEvent BeforeSelectChange(Me, before)
             If before.Cancel Then
-                mblnSuppress = True
-                mGrid.ClearSelection()
-                mLastSelection.ForEach(Sub(r) If r.GridRow IsNot Nothing Then r.GridRow.Selected = True)
-                mblnSuppress = False
+                restoreSelection()
                 Return
             End If
             mLastSelection = newSelection
@@ -359,6 +449,7 @@ Namespace Win.UltraWinGrid
         End Sub
 
         Private Sub mGrid_Sorted(sender As Object, e As EventArgs) Handles mGrid.Sorted
+            restoreSelection()
             RaiseEvent AfterSortChange(Me, e)
         End Sub
 
@@ -368,7 +459,7 @@ Namespace Win.UltraWinGrid
 
         Private Sub mGrid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles mGrid.CellContentClick
             If e.RowIndex < 0 OrElse TypeOf mGrid.Columns(e.ColumnIndex) IsNot DataGridViewButtonColumn Then Return
-            Dim row = rowFor(DisplayLayout.Bands(0), CType(mGrid.Rows(e.RowIndex).DataBoundItem, DataRowView).Row)
+            Dim row = rowFor(DisplayLayout.Bands(0), mGrid.Rows(e.RowIndex))
             RaiseEvent ClickCellButton(Me, New CellEventArgs(row.Cells(mGrid.Columns(e.ColumnIndex).Name)))
         End Sub
 

@@ -216,7 +216,8 @@ Namespace Win.UltraWinGrid
                     column.GridColumn.Width = Integer.Parse(node.GetAttribute("width"))
                     column.GridColumn.DisplayIndex = Math.Min(Integer.Parse(node.GetAttribute("position")), band.Columns.Count - 1)
                 Next
-                band.Source.Sort = CType(bandNodes(i), XmlElement).GetAttribute("sort")
+                Dim sort = CType(bandNodes(i), XmlElement).GetAttribute("sort")
+                mGrid.changeRows(Sub() band.Source.Sort = sort)
             Next
         End Sub
     End Class
@@ -266,9 +267,10 @@ Namespace Win.UltraWinGrid
         ''' </summary>
         Friend Sub applyFilter()
             If View Is Nothing Then Return
-            Source.Filter = String.Join(" AND ", ColumnFilters.Conditions.Select(
+            Dim strFilter = String.Join(" AND ", ColumnFilters.Conditions.Select(
                 Function(c) String.Format("CONVERT([{0}], 'System.String') LIKE '%{1}%'",
                     c.Key.Replace("]", "\]"), escapeLike(c.Value))))
+            Grid.changeRows(Sub() Source.Filter = strFilter)
         End Sub
 
         Private Shared Function escapeLike(text As String) As String
@@ -402,9 +404,15 @@ Namespace Win.UltraWinGrid
             End Get
         End Property
 
-        Friend Sub setCondition(key As String, text As String)
+        ''' <summary>
+        ''' Sets the column's filter text, none for an empty one; False when it stays as it was.
+        ''' </summary>
+        Friend Function setCondition(key As String, text As String) As Boolean
+            Dim oldText As String = Nothing
+            Conditions.TryGetValue(key, oldText)
             If String.IsNullOrEmpty(text) Then Conditions.Remove(key) Else Conditions(key) = text
-        End Sub
+            Return If(oldText, "") <> If(text, "")
+        End Function
     End Class
 
     Public Class SortedColumnsCollection
@@ -426,8 +434,10 @@ Namespace Win.UltraWinGrid
         ''' </summary>
         Public Sub RefreshSort(blnRegroup As Boolean)
             Dim sort = mBand.View.Sort
-            mBand.Source.RemoveSort()
-            mBand.Source.Sort = sort
+            mBand.Grid.changeRows(Sub()
+                                      mBand.Source.RemoveSort()
+                                      mBand.Source.Sort = sort
+                                  End Sub)
         End Sub
     End Class
 

@@ -20,7 +20,7 @@ Namespace Win.UltraWinGrid
         Friend ReadOnly Property GridRow As DataGridViewRow
             Get
                 For Each row As DataGridViewRow In Band.GridView.Rows
-                    If CType(row.DataBoundItem, DataRowView).Row Is DataRow Then Return row
+                    If TryCast(row.DataBoundItem, DataRowView)?.Row Is DataRow Then Return row
                 Next
                 Return Nothing
             End Get
