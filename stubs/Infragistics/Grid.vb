@@ -213,7 +213,7 @@ Namespace Win.UltraWinGrid
                 ElseIf value.GridRow IsNot Nothing Then
                     mGrid.CurrentCell = value.GridRow.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
                 End If
-                restoreSelection()
+                selectOnly(mLastSelection)
             End Set
         End Property
 
@@ -243,6 +243,7 @@ Namespace Win.UltraWinGrid
         End Function
 
         Private Sub bind()
+            Dim blnSuppress = mblnSuppress
             mblnSuppress = True
             mRowCache.Clear()
             Dim table As DataTable = Nothing
@@ -272,8 +273,8 @@ Namespace Win.UltraWinGrid
                 bands.Add(childBand)
             End If
             mChildGrid.Visible = relation IsNot Nothing
-            mGrid.ClearSelection()
             mLastSelection.Clear()
+            selectOnly(mLastSelection)
 
             If table IsNot Nothing Then
                 RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
@@ -282,7 +283,7 @@ Namespace Win.UltraWinGrid
                     RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(row))
                 Next
             End If
-            mblnSuppress = False
+            mblnSuppress = blnSuppress
         End Sub
 
         ''' <summary>
@@ -379,26 +380,25 @@ Namespace Win.UltraWinGrid
             mSummaryLabel.Visible = band.Summaries.Count > 0
         End Sub
 
+        ''' <summary>
+        ''' The selected rows of band 0 in their shown order.
+        ''' </summary>
         Private Function currentSelection() As List(Of UltraGridRow)
             Dim band = DisplayLayout.Bands(0)
-            Return mGrid.SelectedRows.Cast(Of DataGridViewRow).OrderBy(Function(r) r.Index).Select(
+            Return mGrid.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Selected).Select(
                 Function(r) rowFor(band, r)).Where(Function(r) r IsNot Nothing).ToList()
         End Function
 
         Friend Sub selectRow(row As UltraGridRow, blnSelected As Boolean)
-            Dim gridRow = row.GridRow
-            If gridRow Is Nothing Then Return
-            mblnSuppress = True
-            If blnSelected AndAlso Not mGrid.MultiSelect Then mGrid.ClearSelection()
-            gridRow.Selected = blnSelected
-            mblnSuppress = False
+            Dim rows = If(blnSelected AndAlso Not mGrid.MultiSelect, New List(Of UltraGridRow), currentSelection())
+            rows.Remove(row)
+            If blnSelected Then rows.Add(row)
+            selectOnly(rows)
             checkSelection()
         End Sub
 
         Friend Sub clearSelection()
-            mblnSuppress = True
-            mGrid.ClearSelection()
-            mblnSuppress = False
+            selectOnly(New List(Of UltraGridRow))
             checkSelection()
         End Sub
 
@@ -408,7 +408,20 @@ Namespace Win.UltraWinGrid
         ''' </summary>
         Private Sub mGrid_SelectionChanged(sender As Object, e As EventArgs) Handles mGrid.SelectionChanged
             If mblnSuppress OrElse Disposing OrElse mGrid.blnSorting Then Return
-            If mGrid.blnUserInput Then checkSelection() Else restoreSelection()
+            If mGrid.blnUserInput Then checkSelection() Else selectOnly(mLastSelection)
+        End Sub
+
+        ''' <summary>
+        ''' Runs the action with no selection events.
+        ''' </summary>
+        Private Sub suppressed(action As Action)
+            Dim blnSuppress = mblnSuppress
+            mblnSuppress = True
+            Try
+                action()
+            Finally
+                mblnSuppress = blnSuppress
+            End Try
         End Sub
 
         ''' <summary>
@@ -416,19 +429,20 @@ Namespace Win.UltraWinGrid
         ''' selected rows that are still shown.
         ''' </summary>
         Friend Sub changeRows(change As Action)
-            mblnSuppress = True
-            change()
-            mblnSuppress = False
-            restoreSelection()
+            suppressed(change)
+            selectOnly(mLastSelection)
         End Sub
 
-        Private Sub restoreSelection()
-            mblnSuppress = True
-            Dim band = DisplayLayout.Bands(0)
-            For Each gridRow As DataGridViewRow In mGrid.Rows
-                gridRow.Selected = mLastSelection.Contains(rowFor(band, gridRow))
-            Next
-            mblnSuppress = False
+        ''' <summary>
+        ''' Selects exactly these rows of band 0, those that are shown, with no selection events.
+        ''' </summary>
+        Private Sub selectOnly(rows As List(Of UltraGridRow))
+            suppressed(Sub()
+                           Dim band = DisplayLayout.Bands(0)
+                           For Each gridRow As DataGridViewRow In mGrid.Rows
+                               gridRow.Selected = rows.Contains(rowFor(band, gridRow))
+                           Next
+                       End Sub)
         End Sub
 
         ''' <summary>
@@ -441,7 +455,7 @@ Namespace Win.UltraWinGrid
             Dim before As New BeforeSelectChangeEventArgs(GetType(UltraGridRow), New Selected(New SelectedRowsCollection(Me, newSelection)))
             RaiseEvent BeforeSelectChange(Me, before)
             If before.Cancel Then
-                restoreSelection()
+                selectOnly(mLastSelection)
                 Return
             End If
             mLastSelection = newSelection
@@ -449,7 +463,7 @@ Namespace Win.UltraWinGrid
         End Sub
 
         Private Sub mGrid_Sorted(sender As Object, e As EventArgs) Handles mGrid.Sorted
-            restoreSelection()
+            selectOnly(mLastSelection)
             RaiseEvent AfterSortChange(Me, e)
         End Sub
 
