@@ -36,6 +36,13 @@ Public Class PackageViewTests
         Return grid.DisplayLayout.Bands(intBand).Columns.Where(Function(c) Not c.Hidden).Select(Function(c) c.Key).ToArray()
     End Function
 
+    ''' <summary>
+    ''' The text box that stands to the right of the label, on its line.
+    ''' </summary>
+    Private Shared Function boxBeside(label As Label) As TextBox
+        Return find(Of TextBox)(label.Parent).Where(Function(t) Math.Abs(t.Top - label.Top) < 10 AndAlso t.Left > label.Left).OrderBy(Function(t) t.Left).First()
+    End Function
+
     <Fact>
     Public Sub StammdatenShowsMasterDataLinkRevisionsBlanksAndClassifications()
         Dim stamm = find(Of MasterData.ucStamm)(mView).Single()
@@ -60,10 +67,17 @@ Public Class PackageViewTests
         Dim list = contact.UcSelectListAndTabs1.ugSelectList
         Assert.Equal({"ACME", "Bolt"}, column(list, "company"))
 
-        clickRow(list, 0)
+        Dim strShown As String = Nothing
+        Using answerModals(closeMsgBox(Sub(s) strShown = s))
+            clickRow(list, 1)
+            clickRow(list, 0)
+        End Using
+        Assert.Null(strShown)
         Dim address = find(Of MasterData.ucAdresse)(contact).Single()
         Assert.Equal("Main 1", address.txtStreet.Text)
         Assert.Equal("http://acme.invalid", address.txtUrl.Text)
+        Assert.Equal("u", boxBeside(address.lbUserName).Text)
+        Assert.Equal("p", boxBeside(address.lbPassword).Text)
         Assert.Equal({"+49 1", "+49 2"}, column(address.UltraGrid1, "number"))
 
         clickTab(contact.UcSelectListAndTabs1.utabCtrl, "Person")
@@ -80,7 +94,12 @@ Public Class PackageViewTests
         Assert.Equal({"PN-1", "PN-2b"}, column(list, "manfPartnumber"))
         Assert.Equal({"2", "0"}, column(list, "anzCustPartNumber"))
 
-        clickRow(list, 0)
+        Dim strShown As String = Nothing
+        Using answerModals(closeMsgBox(Sub(s) strShown = s))
+            clickRow(list, 1)
+            clickRow(list, 0)
+        End Using
+        Assert.Null(strShown)
         Dim customer = find(Of Partnumber.ucCustomerPartNumbers)(parts).Single().UltraGrid1
         Assert.Equal({"CPN-1", "CPN-2"}, column(customer, "custPartnumber"))
         Assert.Equal({"custDevNumber", "description"}, shownKeys(customer, 1))

@@ -136,9 +136,10 @@ Friend Module TestPackage
 
     ''' <summary>
     ''' Answers the windows that the code under test opens modally: each step is offered every open
-    ''' window in turn, from a timer that ticks inside their modal loops, until it takes one.
+    ''' window in turn, from a timer that ticks inside their modal loops, until it takes one or the
+    ''' timer that it returns is disposed.
     ''' </summary>
-    Friend Sub answerModals(ParamArray steps() As Func(Of Form, Boolean))
+    Friend Function answerModals(ParamArray steps() As Func(Of Form, Boolean)) As Timer
         Dim queue As New Queue(Of Func(Of Form, Boolean))(steps)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
@@ -148,7 +149,8 @@ Friend Module TestPackage
                                    If queue.Count = 0 Then timer.Stop()
                                End Sub
         timer.Start()
-    End Sub
+        Return timer
+    End Function
 
     ''' <summary>
     ''' Takes the open-file dialog, which starts in a new empty folder: enters the file's path and

@@ -83,20 +83,26 @@ Namespace Win.UltraWinGrid
         Implements ISupportInitialize
 
         ''' <summary>
-        ''' A DataGridView that tells whether the user's mouse or keys, or a sort, are at work in it.
+        ''' A DataGridView that tells whether the user's mouse or keys, or a sort, are at work in it,
+        ''' and when it has handled one click or key of the user.
         ''' </summary>
         Private Class InputGrid
             Inherits DataGridView
 
             Friend blnUserInput As Boolean
             Friend blnSorting As Boolean
+            Friend Event UserInputHandled As EventHandler
 
             Private Sub byUser(action As Action)
+                Dim blnOuter = Not blnUserInput
                 blnUserInput = True
                 Try
                     action()
                 Finally
-                    blnUserInput = False
+                    If blnOuter Then
+                        blnUserInput = False
+                        RaiseEvent UserInputHandled(Me, EventArgs.Empty)
+                    End If
                 End Try
             End Sub
 
@@ -403,12 +409,17 @@ Namespace Win.UltraWinGrid
         End Sub
 
         ''' <summary>
-        ''' The user's selection is checked; one that the inner grid makes by itself, as when it is
+        ''' The user's selection is checked once the inner grid has handled the click or key, which
+        ''' may change it in several steps; one that the inner grid makes by itself, as when it is
         ''' bound, shown, filtered or sorted, is taken back.
         ''' </summary>
         Private Sub mGrid_SelectionChanged(sender As Object, e As EventArgs) Handles mGrid.SelectionChanged
-            If mblnSuppress OrElse Disposing OrElse mGrid.blnSorting Then Return
-            If mGrid.blnUserInput Then checkSelection() Else selectOnly(mLastSelection)
+            If mblnSuppress OrElse Disposing OrElse mGrid.blnSorting OrElse mGrid.blnUserInput Then Return
+            selectOnly(mLastSelection)
+        End Sub
+
+        Private Sub mGrid_UserInputHandled(sender As Object, e As EventArgs) Handles mGrid.UserInputHandled
+            If Not (mblnSuppress OrElse Disposing OrElse IsDisposed) Then checkSelection()
         End Sub
 
         ''' <summary>

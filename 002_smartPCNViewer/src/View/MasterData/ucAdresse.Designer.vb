@@ -282,7 +282,7 @@ Partial Class ucAdresse
         '
         'txtUserName
         '
-        Me.txtUserName.Location = New System.Drawing.Point(290, 82)
+        Me.txtUserName.Location = New System.Drawing.Point(80, 82)
         Me.txtUserName.Name = "txtUserName"
         Me.txtUserName.ReadOnly = True
         Me.txtUserName.Size = New System.Drawing.Size(123, 20)
@@ -290,7 +290,7 @@ Partial Class ucAdresse
         '
         'txtPassword
         '
-        Me.txtPassword.Location = New System.Drawing.Point(80, 82)
+        Me.txtPassword.Location = New System.Drawing.Point(290, 82)
         Me.txtPassword.Name = "txtPassword"
         Me.txtPassword.ReadOnly = True
         Me.txtPassword.Size = New System.Drawing.Size(132, 20)
