@@ -71,6 +71,20 @@ Public Class SelectListTests
     End Sub
 
     <Fact>
+    Public Sub SelectedRowGivesItsObjectAndAHostCanKeepItByCancelling()
+        Dim list = partList()
+        list.SelectedObject = mParts(1)
+        Assert.Equal({mParts(1)}, list.SelectedObjects.Cast(Of Partnumber))
+        Assert.Same(list.ugSelectList.Rows(1), list.SelectedGridRow)
+
+        AddHandler list.SelectList_BeforeSelectChange, Sub(sender, e) e.Cancel = True
+        clickRow(list.ugSelectList, 2)
+        Assert.True(list.ugSelectList.Rows(1).Selected)
+        Assert.False(list.ugSelectList.Rows(2).Selected)
+        Assert.Equal({mParts(1)}, list.SelectedObjects.Cast(Of Partnumber))
+    End Sub
+
+    <Fact>
     Public Sub CheckedRowsComeBackFromSelectedObjects()
         Dim list As New ucSelectListAndTabs With {.AllowMultiSelect = True}
         mForm.Controls.Add(list)

@@ -351,7 +351,7 @@ Public Class ucSelectListAndTabs
     End Sub
 
     Private Sub ugSelectList_BeforeSelectChange(sender As Object, e As UltraWinGrid.BeforeSelectChangeEventArgs) Handles ugSelectList.BeforeSelectChange
-        Dim blnSelectAllowed As Boolean
+        Dim blnSelectAllowed As Boolean = True
 
         ' Only row selections are handled. Cell and column selections pass through.
         If e.Type Is GetType(UltraGridRow) Then
