@@ -43,6 +43,19 @@ Public Class PackageViewTests
         Return find(Of TextBox)(label.Parent).Where(Function(t) Math.Abs(t.Top - label.Top) < 10 AndAlso t.Left > label.Left).OrderBy(Function(t) t.Left).First()
     End Function
 
+    ''' <summary>
+    ''' Clicks from the second row of the list to the first, as a user goes from one record to
+    ''' another, and checks that no message box comes up.
+    ''' </summary>
+    Private Shared Sub clickSecondThenFirstRowWithNoMessage(list As UltraGrid)
+        Dim strShown As String = Nothing
+        Using answerModals(closeMsgBox(Sub(s) strShown = s))
+            clickRow(list, 1)
+            clickRow(list, 0)
+        End Using
+        Assert.Null(strShown)
+    End Sub
+
     <Fact>
     Public Sub StammdatenShowsMasterDataLinkRevisionsBlanksAndClassifications()
         Dim stamm = find(Of MasterData.ucStamm)(mView).Single()
@@ -67,12 +80,7 @@ Public Class PackageViewTests
         Dim list = contact.UcSelectListAndTabs1.ugSelectList
         Assert.Equal({"ACME", "Bolt"}, column(list, "company"))
 
-        Dim strShown As String = Nothing
-        Using answerModals(closeMsgBox(Sub(s) strShown = s))
-            clickRow(list, 1)
-            clickRow(list, 0)
-        End Using
-        Assert.Null(strShown)
+        clickSecondThenFirstRowWithNoMessage(list)
         Dim address = find(Of MasterData.ucAdresse)(contact).Single()
         Assert.Equal("Main 1", address.txtStreet.Text)
         Assert.Equal("http://acme.invalid", address.txtUrl.Text)
@@ -94,12 +102,7 @@ Public Class PackageViewTests
         Assert.Equal({"PN-1", "PN-2b"}, column(list, "manfPartnumber"))
         Assert.Equal({"2", "0"}, column(list, "anzCustPartNumber"))
 
-        Dim strShown As String = Nothing
-        Using answerModals(closeMsgBox(Sub(s) strShown = s))
-            clickRow(list, 1)
-            clickRow(list, 0)
-        End Using
-        Assert.Null(strShown)
+        clickSecondThenFirstRowWithNoMessage(list)
         Dim customer = find(Of Partnumber.ucCustomerPartNumbers)(parts).Single().UltraGrid1
         Assert.Equal({"CPN-1", "CPN-2"}, column(customer, "custPartnumber"))
         Assert.Equal({"custDevNumber", "description"}, shownKeys(customer, 1))

@@ -84,14 +84,15 @@ Namespace Win.UltraWinGrid
 
         ''' <summary>
         ''' A DataGridView that tells whether the user's mouse or keys, or a sort, are at work in it,
-        ''' and when it has handled one click or key of the user.
+        ''' and when it has handled a click or key of the user that changed the selection.
         ''' </summary>
         Private Class InputGrid
             Inherits DataGridView
 
             Friend blnUserInput As Boolean
             Friend blnSorting As Boolean
-            Friend Event UserInputHandled As EventHandler
+            Friend Event UserSelectionChanged As EventHandler
+            Private mblnSelectionChanged As Boolean
 
             Private Sub byUser(action As Action)
                 Dim blnOuter = Not blnUserInput
@@ -101,9 +102,17 @@ Namespace Win.UltraWinGrid
                 Finally
                     If blnOuter Then
                         blnUserInput = False
-                        RaiseEvent UserInputHandled(Me, EventArgs.Empty)
+                        If mblnSelectionChanged Then
+                            mblnSelectionChanged = False
+                            RaiseEvent UserSelectionChanged(Me, EventArgs.Empty)
+                        End If
                     End If
                 End Try
+            End Sub
+
+            Protected Overrides Sub OnSelectionChanged(e As EventArgs)
+                mblnSelectionChanged = mblnSelectionChanged OrElse blnUserInput
+                MyBase.OnSelectionChanged(e)
             End Sub
 
             Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
@@ -418,7 +427,7 @@ Namespace Win.UltraWinGrid
             selectOnly(mLastSelection)
         End Sub
 
-        Private Sub mGrid_UserInputHandled(sender As Object, e As EventArgs) Handles mGrid.UserInputHandled
+        Private Sub mGrid_UserSelectionChanged(sender As Object, e As EventArgs) Handles mGrid.UserSelectionChanged
             If Not (mblnSuppress OrElse Disposing OrElse IsDisposed) Then checkSelection()
         End Sub
 
