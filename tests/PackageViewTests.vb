@@ -75,12 +75,18 @@ Public Class PackageViewTests
     <Fact>
     Public Sub ContactsShowAddressAndPersonsOfTheSelectedContact()
         Dim masterData = find(Of MasterData.ucMasterData)(mView).Single()
+        Dim stamm = find(Of MasterData.ucStamm)(masterData).Single()
         clickTab(masterData.UltraTabControl1, "Contacts")
         Dim contact = find(Of MasterData.ucContact)(masterData).Single()
         Dim list = contact.UcSelectListAndTabs1.ugSelectList
         Assert.Equal({"ACME", "Bolt"}, column(list, "company"))
+        Assert.Equal({"Contact Type", "Customer Number", "DUNS Number", "Business Unit", "Company", "E-Mail"},
+                     find(Of DataGridView)(list)(0).Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.HeaderText))
 
+        clickRow(list, 1)
+        Dim addressBefore = find(Of MasterData.ucAdresse)(contact).Single()
         clickSecondThenFirstRowWithNoMessage(list)
+        Assert.True(addressBefore.IsDisposed)
         Dim address = find(Of MasterData.ucAdresse)(contact).Single()
         Assert.Equal("Main 1", address.txtStreet.Text)
         Assert.Equal("http://acme.invalid", address.txtUrl.Text)
@@ -93,6 +99,23 @@ Public Class PackageViewTests
         Assert.Equal({"Anna", "Bert"}, column(persons, "firstname"))
         Dim phones = find(Of DataGridView)(persons).Last()
         Assert.Equal({"111", "112"}, phones.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("number").Value)))
+
+        clickTab(masterData.UltraTabControl1, "Stammdaten")
+        Assert.True(stamm.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub PersonsKeepTheirPhonesWhateverTheirIDs()
+        Dim person As New Objects.Person With {.ID = 7, .Firstname = "Carl", .Phones = New Objects.Phones From {New Objects.Phone With {.Number = "777"}}}
+        Dim strShown As String = Nothing
+        Using frm As New Form, timer = answerModals(closeMsgBox(Sub(s) strShown = s))
+            Dim persons As New MasterData.ucPerson(New Objects.Persons From {person})
+            frm.Controls.Add(persons)
+            frm.Show()
+            Application.DoEvents()
+            Assert.Null(strShown)
+            Assert.Equal("777", CStr(find(Of DataGridView)(persons.UltraGrid1).Last().Rows(0).Cells("number").Value))
+        End Using
     End Sub
 
     <Fact>
@@ -102,7 +125,10 @@ Public Class PackageViewTests
         Assert.Equal({"PN-1", "PN-2b"}, column(list, "manfPartnumber"))
         Assert.Equal({"2", "0"}, column(list, "anzCustPartNumber"))
 
+        clickRow(list, 1)
+        Dim customerBefore = find(Of Partnumber.ucCustomerPartNumbers)(parts).Single()
         clickSecondThenFirstRowWithNoMessage(list)
+        Assert.True(customerBefore.IsDisposed)
         Dim customer = find(Of Partnumber.ucCustomerPartNumbers)(parts).Single().UltraGrid1
         Assert.Equal({"CPN-1", "CPN-2"}, column(customer, "custPartnumber"))
         Assert.Equal({"custDevNumber", "description"}, shownKeys(customer, 1))

@@ -82,9 +82,9 @@ Public Class frmMain
 
             'Fensterposition setzen
             frm.Left = intLeft
-            ' Rows stack upward from the window's own client height, 23 pixels each; e.g. height
-            ' 100, second row gives 100 - 2*23 = 54.
-            frm.Top = frm.ClientSize.Height - intTop * intHeight
+            ' Rows stack upward from the bottom of the MDI area that holds the window, 23 pixels
+            ' each; e.g. height 100, second row gives 100 - 2*23 = 54.
+            frm.Top = frm.Parent.ClientSize.Height - intTop * intHeight
 
             intLeft = frm.Left + frm.Width
         Next

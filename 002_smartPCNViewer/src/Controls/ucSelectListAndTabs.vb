@@ -90,8 +90,13 @@ Public Class ucSelectListAndTabs
                 Me.selectRowByID(mSelectedObject.getID)
             Else
                 ugSelectList.Selected.Rows.Clear()
-                ' Clearing the selection also empties the selected tab page.
-                If Me.SelectedTab IsNot Nothing AndAlso Me.SelectedTab.TabPage IsNot Nothing Then Me.SelectedTab.TabPage.Controls.Clear()
+                ' Clearing the selection also empties the selected tab page and disposes its controls.
+                If Me.SelectedTab IsNot Nothing AndAlso Me.SelectedTab.TabPage IsNot Nothing Then
+                    For Each ctlOld As Control In Me.SelectedTab.TabPage.Controls.Cast(Of Control).ToArray()
+                        ctlOld.Dispose()
+                    Next
+                    Me.SelectedTab.TabPage.Controls.Clear()
+                End If
             End If
         End Set
     End Property

@@ -16,9 +16,12 @@ Public Class frmView
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
 
         Clock.wait(-1, "")
-        mstrTempPath = Helper.XMLReader.createXMLPath(strZipFilePath)
-        mobjSmartPCN = Helper.View.getSmartPCN(mstrTempPath)
-        Clock.stopWait()
+        Try
+            mstrTempPath = Helper.XMLReader.createXMLPath(strZipFilePath)
+            mobjSmartPCN = Helper.View.getSmartPCN(mstrTempPath)
+        Finally
+            Clock.stopWait()
+        End Try
     End Sub
 #End Region
 
@@ -59,9 +62,13 @@ Public Class frmView
             ctlUserControl.Dock = System.Windows.Forms.DockStyle.Fill
             ctlUserControl.Enabled = mblnEnableControls
 
-            ' Each tab switch builds a new control and replaces whatever the selected page held.
+            ' Each tab switch builds a new control and replaces whatever the selected page held,
+            ' which is disposed.
             With UltraTabControl1.SelectedTab.TabPage.Controls
                 Try
+                    For Each ctlOld As Control In .Cast(Of Control).ToArray()
+                        ctlOld.Dispose()
+                    Next
                     .Clear()
                     .Add(ctlUserControl)
                 Catch ex As Exception

@@ -76,12 +76,12 @@ Public Class ucContact
         mdt = New DataTable("Contacts")
         With mdt.Columns
             .Add("ID")
-            .Add("contactType").Caption = "PCN-Number"
-            .Add("customerNumber").Caption = "PCN-Number (Manufacturer)"
-            .Add("dunsNumber").Caption = "Title"
-            .Add("businessUunit").Caption = "Alert type Major - Minor"
-            .Add("company").Caption = "Manufacturer Part Package"
-            .Add("email").Caption = "Additional Part Information"
+            .Add("contactType").Caption = "Contact Type"
+            .Add("customerNumber").Caption = "Customer Number"
+            .Add("dunsNumber").Caption = "DUNS Number"
+            .Add("businessUunit").Caption = "Business Unit"
+            .Add("company").Caption = "Company"
+            .Add("email").Caption = "E-Mail"
             .Add("Object", GetType(Objects.Contact))
         End With
     End Sub
@@ -172,6 +172,9 @@ Public Class ucContact
         Else 'kein selected Pattern
             ' With no selected contact, every tab page is emptied.
             For Each objTab As Infragistics.Win.UltraWinTabControl.UltraTab In utabSelected.TabControl.Tabs
+                For Each ctlOld As Control In objTab.TabPage.Controls.Cast(Of Control).ToArray()
+                    ctlOld.Dispose()
+                Next
                 objTab.TabPage.Controls.Clear()
             Next
         End If
@@ -182,7 +185,10 @@ Public Class ucContact
             With utabSelected.TabControl.SelectedTab.TabPage.Controls
                 Try
                     ' Cleared first, so the page holds only the view for the current contact and
-                    ' tab.
+                    ' tab; the old view is disposed.
+                    For Each ctlOld As Control In .Cast(Of Control).ToArray()
+                        ctlOld.Dispose()
+                    Next
                     .Clear()
                     .Add(ctlUser)
                 Catch ex As Exception

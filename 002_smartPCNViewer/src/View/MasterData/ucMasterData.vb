@@ -27,7 +27,9 @@ Public Class ucMasterData
 
     Private Sub ucMasterData_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         ' Width - 1 and Height - 1 keep the right and bottom border lines inside the control.
-        e.Graphics.DrawRectangle(New Pen(ColorTranslator.FromHtml("&H000000")), 0, 0, Width - 1, Height - 1)
+        Using penBorder As New Pen(ColorTranslator.FromHtml("&H000000"))
+            e.Graphics.DrawRectangle(penBorder, 0, 0, Width - 1, Height - 1)
+        End Using
         ResumeLayout(True)
     End Sub
 
@@ -62,6 +64,10 @@ Public Class ucMasterData
 
             With UltraTabControl1.SelectedTab.TabPage.Controls
                 Try
+                    ' The old control is disposed before the page is cleared.
+                    For Each ctlOld As Control In .Cast(Of Control).ToArray()
+                        ctlOld.Dispose()
+                    Next
                     .Clear()
                     .Add(mControl)
                 Catch ex As Exception

@@ -66,7 +66,7 @@ Public Class ucPerson
                     mRow.Item("email") = mPerson.Email
                     mRow.Item("Object") = mPerson
                     mdt.Rows.Add(mRow)
-                    loadPhoneList(mPerson)
+                    loadPhoneList(mPerson, mRow.Item("ID"))
                 Catch ex As Exception
                     logMessage(ex.ToString, True, "")
                 End Try
@@ -94,16 +94,15 @@ Public Class ucPerson
         End With
     End Sub
 
-    Private Sub loadPhoneList(ByRef objPerson As Person)
+    Private Sub loadPhoneList(ByRef objPerson As Person, intPersonRowID As Integer)
         Dim mRow As DataRow
         Dim objPhone As Phone
 
         For Each objPhone In objPerson.Phones
             Try
                 mRow = dt.NewRow
-                ' Links to the person's own ID, not to the auto-numbered row ID; a phone whose
-                ' Person.ID has no matching row fails the constraint, is logged and skipped.
-                mRow.Item("Person_ID") = objPerson.ID
+                ' Links to the auto-numbered ID of the person's row, which the relation joins on.
+                mRow.Item("Person_ID") = intPersonRowID
                 mRow.Item("type") = objPhone.Type
                 mRow.Item("number") = objPhone.Number
                 dt.Rows.Add(mRow)

@@ -169,6 +169,9 @@ Public Class ucPartNumber
             ' With no selected part every tab page is emptied, so no page keeps showing controls
             ' for an earlier part.
             For Each objTab As Infragistics.Win.UltraWinTabControl.UltraTab In utabSelected.TabControl.Tabs
+                For Each ctlOld As Control In objTab.TabPage.Controls.Cast(Of Control).ToArray()
+                    ctlOld.Dispose()
+                Next
                 objTab.TabPage.Controls.Clear()
             Next
         End If
@@ -179,6 +182,10 @@ Public Class ucPartNumber
             ' they are selected.
             With utabSelected.TabControl.SelectedTab.TabPage.Controls
                 Try
+                    ' The old control is disposed before the page is cleared.
+                    For Each ctlOld As Control In .Cast(Of Control).ToArray()
+                        ctlOld.Dispose()
+                    Next
                     .Clear()
                     .Add(uCtl)
                 Catch ex As Exception
