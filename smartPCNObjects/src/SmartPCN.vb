@@ -20,10 +20,7 @@ Public Class SmartPCN
             Return Me.mAttachements
         End Get
         Set(value As Attachements)
-            ' Both branches store the value as given, so assigning Nothing clears the attachments
-            ' and any other object is kept without checks. The same pattern holds for every setter
-            ' below.
-            If value IsNot Nothing Then Me.mAttachements = value Else Me.mAttachements = Nothing
+            Me.mAttachements = value
         End Set
     End Property
 
@@ -32,7 +29,7 @@ Public Class SmartPCN
             Return Me.mCauseOfChanges
         End Get
         Set(value As CauseOfChanges)
-            If value IsNot Nothing Then Me.mCauseOfChanges = value Else Me.mCauseOfChanges = Nothing
+            Me.mCauseOfChanges = value
         End Set
     End Property
 
@@ -41,7 +38,7 @@ Public Class SmartPCN
             Return Me.mDifference
         End Get
         Set(value As Difference)
-            If value IsNot Nothing Then Me.mDifference = value Else Me.mDifference = Nothing
+            Me.mDifference = value
         End Set
     End Property
 
@@ -50,7 +47,6 @@ Public Class SmartPCN
             Return Me.mEolInformation
         End Get
         Set(value As EolInformation)
-            If value IsNot Nothing Then Me.mEolInformation = value Else Me.mEolInformation = Nothing
             Me.mEolInformation = value
         End Set
     End Property
@@ -60,7 +56,7 @@ Public Class SmartPCN
             Return Me.mMasterData
         End Get
         Set(value As MasterData)
-            If value IsNot Nothing Then Me.mMasterData = value Else Me.mMasterData = Nothing
+            Me.mMasterData = value
         End Set
     End Property
 
@@ -69,8 +65,6 @@ Public Class SmartPCN
             Return Me.mPartnumbers
         End Get
         Set(value As Partnumbers)
-            If value IsNot Nothing Then Me.mPartnumbers = value Else Me.mPartnumbers = Nothing
-
             Me.mPartnumbers = value
         End Set
     End Property
@@ -80,7 +74,6 @@ Public Class SmartPCN
             Return Me.mClassificationInfo
         End Get
         Set(value As Classifications)
-            If value IsNot Nothing Then Me.mClassificationInfo = value Else Me.mClassificationInfo = Nothing
             Me.mClassificationInfo = value
         End Set
     End Property

@@ -14,7 +14,7 @@ Public Class frmMain
         Clock.parentHandle = Me.Handle
 
         'Version anzeigen
-        Dim strRelease As String = Application.ProductVersion.ToString
+        Dim strRelease As String = Application.ProductVersion
         strRelease = strRelease.Substring(0, strRelease.LastIndexOf("."))
 
         Statusbar1.Panels(0).Text = "Release: V " + strRelease

@@ -412,7 +412,6 @@ Public Class View
     ''' order.
     ''' </summary>
     Private Shared Function getMasterData(root As XmlNode) As Objects.MasterData
-        Dim listOfPn As XmlNodeList = root.ChildNodes
         Dim objMasterData As New Objects.MasterData
         Dim objBlanks As New Objects.Blanks
         For Each attribute As XmlAttribute In root.Attributes

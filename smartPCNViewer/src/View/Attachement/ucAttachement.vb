@@ -161,7 +161,6 @@ Public Class ucAttachement
         Try
             If e.Cell.Column.Key = "Open" Then
                 Dim objAttachement As smartPCN.Objects.Attachement
-				objAttachement = Nothing
 
 				' The hidden "Obj" cell holds the object stored by initList.
 				objAttachement = e.Cell.Row.Cells("Obj").Value

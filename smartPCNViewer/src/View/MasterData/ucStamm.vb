@@ -61,10 +61,8 @@ Public Class ucStamm
         Dim dt As New DataTable("Master Data Blank")
         dt.Columns.Add("Blank")
         Try
-            dt.Clear()
             Dim row As DataRow
 
-            row = dt.NewRow()
             For Each blank As smartPCN.Objects.Blank In mMasterData.Blanks
                 row = dt.NewRow()
                 row("Blank") = blank.Blank
