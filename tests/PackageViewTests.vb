@@ -138,7 +138,7 @@ Public Class PackageViewTests
         clickTab(parts.UcSelectListAndTabs1.utabCtrl, "Qualifikation")
         Dim qualification = find(Of Partnumber.ucQualifikation)(parts).Single()
         Assert.Equal("samples", qualification.txtSamplesDate.Text)
-        Assert.Equal("http://q.invalid", qualification.txrUrl.Text)
+        Assert.Equal("http://q.invalid", qualification.txtUrl.Text)
 
         clickTab(parts.UcSelectListAndTabs1.utabCtrl, "End of Life")
         Dim endOfLife = find(Of Partnumber.ucEndofLife)(parts).Single()

@@ -44,7 +44,7 @@ Public Class Contact
     Public Property ContactType As String
     Public Property CustomerNumber As String
     Public Property DunsNumber As String
-    Public Property BusinessUunit As String
+    Public Property BusinessUnit As String
     Public Property Company As String
     Public Property Email As String
     Public Property Link As Link

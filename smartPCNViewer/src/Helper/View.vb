@@ -209,22 +209,17 @@ Public Class View
                 Case "lastOrderNumber"
                     objCustPn.LastOrderNumber = node.InnerText
                 Case "customerDeviceNumbers"
-                    objCustPn.CustomerDeviceNumbers = getcustomerDeviceNumber(node)
+                    objCustPn.CustomerDeviceNumbers = getCustomerDeviceNumbers(node)
             End Select
         Next
         Return objCustPn
     End Function
 
-    ''' <summary>
-    ''' Two overloads share this name. With one argument it reads the list. The call inside the loop
-    ''' passes an Integer ID and therefore binds to the single-item overload below, not back to this
-    ''' method.
-    ''' </summary>
-    Private Shared Function getcustomerDeviceNumber(root As XmlNode) As Objects.CustomerDeviceNumbers
+    Private Shared Function getCustomerDeviceNumbers(root As XmlNode) As Objects.CustomerDeviceNumbers
         Dim listOfcustomerDeviceNumbers As New CustomerDeviceNumbers
         Dim id As Integer = 1
         For Each node As XmlNode In root.ChildNodes
-            listOfcustomerDeviceNumbers.Add(getcustomerDeviceNumber(node, id))
+            listOfcustomerDeviceNumbers.Add(getCustomerDeviceNumber(node, id))
             id += 1
         Next
         Return listOfcustomerDeviceNumbers
@@ -234,7 +229,7 @@ Public Class View
     ''' The three names are aliases for one value. The last one read wins: attributes first, then
     ''' elements.
     ''' </summary>
-    Private Shared Function getcustomerDeviceNumber(root As XmlNode, id As Integer) As Objects.CustomerDeviceNumber
+    Private Shared Function getCustomerDeviceNumber(root As XmlNode, id As Integer) As Objects.CustomerDeviceNumber
         Dim objCustDevNumber As New CustomerDeviceNumber
         objCustDevNumber.ID = id
         For Each attribute As XmlAttribute In root.Attributes
@@ -520,7 +515,7 @@ Public Class View
                 Case "dunsNumber"
                     objContact.DunsNumber = attribute.Value
                 Case "businessUnit"
-                    objContact.BusinessUunit = attribute.Value
+                    objContact.BusinessUnit = attribute.Value
                 Case "company"
                     objContact.Company = attribute.Value
                 Case "email"
@@ -536,7 +531,7 @@ Public Class View
                 Case "dunsNumber"
                     objContact.DunsNumber = node.InnerText
                 Case "businessUnit"
-                    objContact.BusinessUunit = node.InnerText
+                    objContact.BusinessUnit = node.InnerText
                 Case "company"
                     objContact.Company = node.InnerText
                 Case "email"
@@ -548,9 +543,7 @@ Public Class View
                 Case "phone"
                     objPhones.Add(getPhone(node))
                 Case "persons"
-                    ' Passing a Phones object selects the list-reading overload below. Passing an
-                    ' Integer ID would select the single-person reader.
-                    objContact.Persons = getPerson(node, objPhones)
+                    objContact.Persons = getPersons(node)
                 Case "address"
                     objContact.Adress = getAdress(node)
             End Select
@@ -560,11 +553,7 @@ Public Class View
         Return objContact
     End Function
 
-    ''' <summary>
-    ''' Both overloads take two arguments and are told apart only by the type of the second. Inside
-    ''' the loop the Integer ID binds to the single-person reader.
-    ''' </summary>
-    Private Shared Function getPerson(root As XmlNode, objPhones As Objects.Phones) As Objects.Persons
+    Private Shared Function getPersons(root As XmlNode) As Objects.Persons
         Dim listOfPersons As New Persons
         Dim id As Integer = 1
         For Each node As XmlNode In root.ChildNodes

@@ -164,14 +164,14 @@ Public Class ucAttachement
 
 				' The hidden "Obj" cell holds the object stored by initList.
 				objAttachement = e.Cell.Row.Cells("Obj").Value
-                CallAattachments(objAttachement)
+                CallAttachments(objAttachement)
             End If
         Catch ex As Exception
             logMessage(ex.ToString, True, "")
         End Try
     End Sub
 
-    Private Sub CallAattachments(ByVal objAttachment As smartPCN.Objects.Attachement)
+    Private Sub CallAttachments(ByVal objAttachment As smartPCN.Objects.Attachement)
         Dim DirInfo As DirectoryInfo
         Dim strFilePath As String
         Dim iResult As Integer

@@ -22,7 +22,7 @@ Public Class ucAdresse
     ''' Order matters: the table must exist before loadPhoneList clears and fills it, and binding it
     ''' fires InitializeLayout, which needs the "ID" and "Object" columns.
     ''' </summary>
-    Private Sub ucEndofLife_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ucAdresse_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         stammAddress()
         stammLink()
         initPhoneDataTable()

@@ -79,7 +79,7 @@ Public Class ucContact
             .Add("contactType").Caption = "Contact Type"
             .Add("customerNumber").Caption = "Customer Number"
             .Add("dunsNumber").Caption = "DUNS Number"
-            .Add("businessUunit").Caption = "Business Unit"
+            .Add("businessUnit").Caption = "Business Unit"
             .Add("company").Caption = "Company"
             .Add("email").Caption = "E-Mail"
             .Add("Object", GetType(Objects.Contact))
@@ -101,7 +101,7 @@ Public Class ucContact
                 row.Item("contactType") = objContact.ContactType
                 row.Item("customerNumber") = objContact.CustomerNumber
                 row.Item("dunsNumber") = objContact.DunsNumber
-                row.Item("businessUunit") = objContact.BusinessUunit
+                row.Item("businessUnit") = objContact.BusinessUnit
                 row.Item("company") = objContact.Company
                 row.Item("email") = objContact.Email
                 ' The hidden Object column carries the contact itself, which AfterSelectChange
@@ -133,7 +133,7 @@ Public Class ucContact
 
 #End Region
 
-#Region "MongoObject"
+#Region "Selection"
 
     Private Sub UcSelectListAndTabs1_SelectList_AfterSelectChange(sender As Object, e As Infragistics.Win.UltraWinGrid.AfterSelectChangeEventArgs, ByRef blnEnableControls As Boolean) Handles UcSelectListAndTabs1.SelectList_AfterSelectChange
         mblnEnableControls = blnEnableControls

@@ -100,15 +100,15 @@ Public Class ucStamm
         Me.mdt.Clear()
         Dim row As DataRow
         If Not mRevisions Is Nothing Then
-            For Each link As Revision In mRevisions
+            For Each objRevision As Revision In mRevisions
                 ' Each revision gets its own Try, so one failing revision is logged and skipped
                 ' while the rest are still listed.
                 Try
                     row = Me.mdt.NewRow
-                    row("ID") = link.ID
-                    row("date") = link.RDate
-                    row("number") = link.Revnumber
-                    row("Object") = link
+                    row("ID") = objRevision.ID
+                    row("date") = objRevision.RDate
+                    row("number") = objRevision.Revnumber
+                    row("Object") = objRevision
                     Me.mdt.Rows.Add(row)
 
                 Catch ex As Exception

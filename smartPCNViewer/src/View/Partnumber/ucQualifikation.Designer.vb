@@ -35,7 +35,7 @@ Partial Class ucQualifikation
         Me.lbSchedule = New System.Windows.Forms.Label()
         Me.txtSchedule = New System.Windows.Forms.TextBox()
         Me.UltraGroupBox2 = New Infragistics.Win.Misc.UltraGroupBox()
-        Me.txrUrl = New System.Windows.Forms.TextBox()
+        Me.txtUrl = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.txtUserName = New System.Windows.Forms.TextBox()
         Me.lbUsername = New System.Windows.Forms.Label()
@@ -171,7 +171,7 @@ Partial Class ucQualifikation
         '
         'UltraGroupBox2
         '
-        Me.UltraGroupBox2.Controls.Add(Me.txrUrl)
+        Me.UltraGroupBox2.Controls.Add(Me.txtUrl)
         Me.UltraGroupBox2.Controls.Add(Me.Label1)
         Me.UltraGroupBox2.Controls.Add(Me.txtUserName)
         Me.UltraGroupBox2.Controls.Add(Me.lbUsername)
@@ -184,17 +184,17 @@ Partial Class ucQualifikation
         Me.UltraGroupBox2.TabIndex = 1
         Me.UltraGroupBox2.Text = "Qualifikation Report/Result"
         '
-        'txrUrl
+        'txtUrl
         '
-        Me.txrUrl.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.txtUrl.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.txrUrl.Location = New System.Drawing.Point(86, 100)
-        Me.txrUrl.Multiline = True
-        Me.txrUrl.Name = "txrUrl"
-        Me.txrUrl.ReadOnly = True
-        Me.txrUrl.Size = New System.Drawing.Size(268, 104)
-        Me.txrUrl.TabIndex = 20
+        Me.txtUrl.Location = New System.Drawing.Point(86, 100)
+        Me.txtUrl.Multiline = True
+        Me.txtUrl.Name = "txtUrl"
+        Me.txtUrl.ReadOnly = True
+        Me.txtUrl.Size = New System.Drawing.Size(268, 104)
+        Me.txtUrl.TabIndex = 20
         '
         'Label1
         '
@@ -289,7 +289,7 @@ Partial Class ucQualifikation
     Friend WithEvents lbSchedule As Label
     Friend WithEvents txtSchedule As TextBox
     Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
-    Friend WithEvents txrUrl As TextBox
+    Friend WithEvents txtUrl As TextBox
     Friend WithEvents Label1 As Label
     Friend WithEvents txtUserName As TextBox
     Friend WithEvents lbUsername As Label

@@ -13,7 +13,7 @@ Public Class ucQualifikation
     ''' Fields are filled only once, when the control first loads, so a qualification changed after
     ''' that is not shown until a new control is created.
     ''' </summary>
-    Private Sub ucStammdaten_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub ucQualifikation_Load(sender As Object, e As EventArgs) Handles Me.Load
         initQualifikation(mQualification)
         initQualifikationReport()
     End Sub
@@ -35,7 +35,7 @@ Public Class ucQualifikation
             ' If the qualification or its report is Nothing, the URL and login boxes stay empty.
             If Not mQualification.QualificationReport Is Nothing Then
                 With mQualification.QualificationReport
-                    txrUrl.Text = .Url
+                    txtUrl.Text = .Url
                     txtPassword.Text = .Password
                     txtUserName.Text = .Username
                 End With
